@@ -179,10 +179,10 @@ Module timecardmodule
 
     End Sub
     Sub LoadLogFirst()
-        ' Reads the stored path, not varSaveTo; an empty value leaves the list unchanged.
+        ' Reads the stored path, not varSaveTo; an empty value or a missing file leaves the list
+        ' unchanged.
         varLoadFrom = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\TalsaTec\TimeCard\", "SavePath", "")
-        If varLoadFrom <> "" Then
-            ' Opened before Clear, so a missing file throws while the list still holds its items.
+        If varLoadFrom <> "" AndAlso File.Exists(varLoadFrom) Then
             Dim SR As New StreamReader(varLoadFrom)
             timecard.lstTimeCard.Items.Clear()
             Dim varReadLog As String

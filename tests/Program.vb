@@ -42,11 +42,12 @@ Module Program
         GetType(timecardmodule).TypeInitializer.Invoke(Nothing, Nothing)
         varPrompts.Clear()
         varAnswers.Clear()
-        Dim varError As Exception = Nothing
+        Dim varError As New Exception("The window did not come up.")
         Dim varShown As EventHandler = Nothing
         varShown = Sub()
                        RemoveHandler Application.Idle, varShown
                        Dim varWindow As timecard = My.Forms.timecard
+                       varError = Nothing
                        Try
                            varSteps()
                        Catch ex As Exception
@@ -60,6 +61,7 @@ Module Program
             tmrAnswer.Start()
             My.MyApplication.Main(New String() {})
         End Using
+        RemoveHandler Application.Idle, varShown
         File.Delete(varLogPath)
         If varError IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(varError).Throw()
     End Sub

@@ -9,4 +9,13 @@ Public Class StartTests
                        Assert.Equal({"first line", "second line"}, My.Forms.timecard.lstTimeCard.Items.Cast(Of String)())
                    End Sub)
     End Sub
+
+    <Fact>
+    Public Sub StartWithoutStoredLogFileShowsEmptyList()
+        RunProgram(Nothing,
+                   Sub()
+                       Assert.True(My.Forms.timecard.Visible)
+                       Assert.Empty(My.Forms.timecard.lstTimeCard.Items)
+                   End Sub)
+    End Sub
 End Class
