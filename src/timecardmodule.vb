@@ -9,7 +9,7 @@ Module timecardmodule
     Public varLoadFrom As String
     Public varSaveTo As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\TalsaTec\TimeCard\", "SavePath", "")
     ''' <summary>
-    ''' Fixed at first use, so every clock-out line of a session carries this same date.
+    ''' The date of the current shift's clock-in, which its clock-out line carries.
     ''' </summary>
     Public dteToday As Date = Date.Today
     Public varIconShow As Boolean
@@ -63,6 +63,8 @@ Module timecardmodule
         If varTimeRunning = False Then
             timecard.tmrTimeCard.Enabled = True
             varTimeRunning = True
+            varBreakEnabled = False
+            dteToday = Date.Today
             varTimeHours = 0
             varTimeMinutes = 0
             varTimeSeconds = 0
