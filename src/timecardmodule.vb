@@ -33,8 +33,8 @@ Module timecardmodule
 
 
     ''' <summary>
-    ''' Only a Yes writes the file. Choosing another location only records the path; nothing is
-    ''' written until the next export.
+    ''' Only a Yes writes the file. Once another location is chosen, the log is offered for saving
+    ''' there.
     ''' </summary>
     Sub ExportLog()
         DefaultSaveSet()
@@ -52,6 +52,7 @@ Module timecardmodule
             If TimeCardSettings.dlgSaveLocation.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
                 varSaveTo = TimeCardSettings.dlgSaveLocation.FileName
                 TimeCardSettings.txtSaveTo.Text = TimeCardSettings.dlgSaveLocation.FileName
+                ExportLog()
             End If
         End If
 
@@ -133,16 +134,17 @@ Module timecardmodule
             Dim varItem As Object
             varItem = timecard.lstTimeCard.SelectedItem
             If MessageBox.Show("Are you sure you want to delete the item '" & varItem & "'?", "TimeCard", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                ' Remove matches by value, so among identical lines the earliest one is removed.
-                timecard.lstTimeCard.Items.Remove(varItem)
+                ' Removes by index, so among identical lines the selected one goes.
+                timecard.lstTimeCard.Items.RemoveAt(timecard.lstTimeCard.SelectedIndex)
             End If
         End If
     End Sub
 
     Sub LoadLog()
         Dim varReadLog As String
-        ' Any answer but Yes, Cancel included, runs ExportLog before loading.
-        If MessageBox.Show("Do you want to close the currently open log without saving?", "TimeCard", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+        ' No runs ExportLog before loading; Cancel loads nothing.
+        Dim varAnswer As DialogResult = MessageBox.Show("Do you want to close the currently open log without saving?", "TimeCard", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
+        If varAnswer = Windows.Forms.DialogResult.Yes Then
             If TimeCardSettings.dlgLoadLog.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
                 timecard.lstTimeCard.Items.Clear()
                 ' The loaded file becomes the save target, so the next export overwrites it.
@@ -160,7 +162,7 @@ Module timecardmodule
                 SR.Close()
                 SR.Dispose()
             End If
-        Else
+        ElseIf varAnswer = Windows.Forms.DialogResult.No Then
             ExportLog()
             If TimeCardSettings.dlgLoadLog.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
                 timecard.lstTimeCard.Items.Clear()
