@@ -28,9 +28,8 @@ Public Class TimeCardSettings
 
     Private Sub btnSaveTo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveTo.Click
         If dlgSaveLocation.ShowDialog <> Windows.Forms.DialogResult.Cancel Then
-            ' Changes only varSaveTo and the box; the registry is written on OK, and Cancel leaves
-            ' varSaveTo changed.
-            varSaveTo = dlgSaveLocation.FileName
+            ' Changes only the box; OK stores it and makes it the save path, Cancel leaves both as
+            ' they were.
             txtSaveTo.Text = dlgSaveLocation.FileName
         End If
     End Sub
