@@ -1,5 +1,35 @@
 Public Class ClockTests
     <Fact>
+    Public Sub ClockInStartsTheCountOnlyOnce()
+        RunProgram({},
+                   Sub()
+                       Dim varWindow As timecard = My.Forms.timecard
+                       varWindow.btnStartTime.PerformClick()
+                       Assert.True(varWindow.tmrTimeCard.Enabled)
+                       Assert.Equal("Time: 0 hrs, 0 min, 0 sec.", varWindow.lblTimeCardStatus.Text)
+                       WaitFor(Function() varTimeSeconds = 1)
+                       Answer("OK")
+                       varWindow.btnStartTime.PerformClick()
+                       Assert.Equal({"You have already clocked in."}, varPrompts)
+                       Assert.True(varTimeSeconds >= 1)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EachTickAddsASecondAndCarriesIntoMinutesAndHours()
+        RunProgram({},
+                   Sub()
+                       Dim varWindow As timecard = My.Forms.timecard
+                       varWindow.btnStartTime.PerformClick()
+                       varTimeMinutes = 59
+                       varTimeSeconds = 59
+                       WaitFor(Function() varWindow.lblTimeCardStatus.Text <> "Time: 0 hrs, 0 min, 0 sec.")
+                       Assert.Equal("Time: 1 hrs, 0 min, 0 sec.", varWindow.lblTimeCardStatus.Text)
+                       Assert.Equal("1 HRS 0 MIN 0 SEC", varWindow.icoTimeCard.Text)
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub BreakPausesAndResumesAfterEveryClockIn()
         RunProgram({},
                    Sub()

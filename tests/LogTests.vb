@@ -2,6 +2,19 @@ Public Class LogTests
     Private Const c_strClose As String = "Do you want to close the currently open log without saving?"
 
     <Fact>
+    Public Sub AddNoteAddsTheTextUnlessThereIsNone()
+        RunProgram({},
+                   Sub()
+                       Dim varWindow As timecard = My.Forms.timecard
+                       Answer("a note|OK", "OK", "OK")
+                       varWindow.btnAddNote.PerformClick()
+                       varWindow.AddNoteToolStripMenuItem.PerformClick()
+                       Assert.Equal({"TimeCard", "TimeCard", "You did not enter any text."}, varPrompts)
+                       Assert.Equal({"a note"}, varWindow.lstTimeCard.Items.Cast(Of String)())
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub DeleteRemovesTheSelectedLineOnlyOnYes()
         RunProgram({"a", "b", "a"},
                    Sub()
