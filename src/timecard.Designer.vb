@@ -192,7 +192,7 @@ Partial Class timecard
         'LoadLogToolStripMenuItem
         '
         Me.LoadLogToolStripMenuItem.Name = "LoadLogToolStripMenuItem"
-        Me.LoadLogToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.O), System.Windows.Forms.Keys)
+        Me.LoadLogToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.L), System.Windows.Forms.Keys)
         Me.LoadLogToolStripMenuItem.Size = New System.Drawing.Size(189, 22)
         Me.LoadLogToolStripMenuItem.Text = "&Load Log"
         '

@@ -41,6 +41,9 @@ Public Class LogTests
                        Answer("Cancel")
                        varWindow.btnLoadLog.PerformClick()
                        Assert.Equal({"old", "new"}, varWindow.lstTimeCard.Items.Cast(Of String)())
+                       Answer("Cancel")
+                       ' Ctrl+L, as the window hands a key press to its menu
+                       GetType(Form).GetMethod("ProcessCmdKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(varWindow, {Message.Create(varWindow.Handle, &H100, New IntPtr(Keys.L), IntPtr.Zero), Keys.Control Or Keys.L})
                        Answer("No", "Yes", varOther & "|Open")
                        varWindow.btnLoadLog.PerformClick()
                        Assert.Equal({"old", "new"}, File.ReadAllLines(varLogPath))
@@ -49,7 +52,7 @@ Public Class LogTests
                        Answer("Yes", varLogPath & "|Open")
                        varWindow.LoadLogToolStripMenuItem.PerformClick()
                        File.Delete(varOther)
-                       Assert.Equal({c_strClose, c_strClose, "Save log to " & varLogPath & " and overwrite old file?", "Load a TimeCard Log...", c_strClose, "Load a TimeCard Log..."}, varPrompts)
+                       Assert.Equal({c_strClose, c_strClose, c_strClose, "Save log to " & varLogPath & " and overwrite old file?", "Load a TimeCard Log...", c_strClose, "Load a TimeCard Log..."}, varPrompts)
                        Assert.Equal({"old", "new"}, varWindow.lstTimeCard.Items.Cast(Of String)())
                        Assert.Equal(varLogPath, varSaveTo)
                    End Sub)
