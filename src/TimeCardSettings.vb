@@ -1,12 +1,12 @@
 Public Class TimeCardSettings
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\TalsaTec\TimeCard\", "User", txtUser.Text)
-        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\TalsaTec\TimeCard\", "SavePath", txtSaveTo.Text)
+        My.Computer.Registry.SetValue(c_strKeyName, "User", txtUser.Text)
+        My.Computer.Registry.SetValue(c_strKeyName, "SavePath", txtSaveTo.Text)
         ' Reading back keeps the module values equal to the registry; DefaultSaveSet then restores
         ' the default path if the box was emptied.
-        varUserName = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\TalsaTec\TimeCard\", "User", "")
-        varSaveTo = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\TalsaTec\TimeCard\", "SavePath", "")
+        varUserName = My.Computer.Registry.GetValue(c_strKeyName, "User", "")
+        varSaveTo = My.Computer.Registry.GetValue(c_strKeyName, "SavePath", "")
         TimeCard.lblUser.Text = varUserName
         DefaultSaveSet()
         Me.Close()
@@ -17,8 +17,8 @@ Public Class TimeCardSettings
     End Sub
 
     Private Sub TimeCardSettings_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        txtUser.Text = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\TalsaTec\TimeCard\", "User", "")
-        txtSaveTo.Text = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\TalsaTec\TimeCard\", "SavePath", "")
+        txtUser.Text = My.Computer.Registry.GetValue(c_strKeyName, "User", "")
+        txtSaveTo.Text = My.Computer.Registry.GetValue(c_strKeyName, "SavePath", "")
         ' Runs after the box is filled, so with no stored path the box stays blank while varSaveTo
         ' gets the default.
         DefaultSaveSet()

@@ -5,9 +5,9 @@ Module timecardmodule
     ''' <summary>
     ''' Read once when the module is first used; a missing registry value gives "".
     ''' </summary>
-    Public varUserName As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\TalsaTec\TimeCard\", "User", "")
+    Public varUserName As String = My.Computer.Registry.GetValue(c_strKeyName, "User", "")
     Public varLoadFrom As String
-    Public varSaveTo As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\TalsaTec\TimeCard\", "SavePath", "")
+    Public varSaveTo As String = My.Computer.Registry.GetValue(c_strKeyName, "SavePath", "")
     ''' <summary>
     ''' The date of the current shift's clock-in, which its clock-out line carries.
     ''' </summary>
@@ -185,7 +185,7 @@ Module timecardmodule
     Sub LoadLogFirst()
         ' Reads the stored path, not varSaveTo; an empty value or a missing file leaves the list
         ' unchanged.
-        varLoadFrom = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\TalsaTec\TimeCard\", "SavePath", "")
+        varLoadFrom = My.Computer.Registry.GetValue(c_strKeyName, "SavePath", "")
         If varLoadFrom <> "" AndAlso File.Exists(varLoadFrom) Then
             Dim SR As New StreamReader(varLoadFrom)
             timecard.lstTimeCard.Items.Clear()
