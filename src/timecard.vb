@@ -39,7 +39,7 @@ Public Class timecard
 
         lblTimeCardStatus.Text = "Time: " & varTimeHours & " hrs, " & varTimeMinutes & " min, " & varTimeSeconds & " sec."
         ' NotifyIcon text longer than 63 characters throws, so keep this tooltip short.
-        icoTimeCard.Text = "" & varTimeHours & " HRS " & varTimeMinutes & " MIN " & varTimeSeconds & " SEC"
+        icoTimeCard.Text = varTimeHours & " HRS " & varTimeMinutes & " MIN " & varTimeSeconds & " SEC"
 
     End Sub
 
